@@ -1,0 +1,5 @@
+''' <summary>
+''' Has no members, so it holds no state or behaviour of its own.
+''' </summary>
+Public Class clsDataSorter
+End Class
