@@ -39,13 +39,13 @@ Public Class frmDataSorter
         ' 3 to lastline - 1.
         For i = 4 To tmpLine.GetLength(0) - 2
             If tmpVals(i, 0) = "" Or tmpVals(i, 0) = Nothing Then
-                lastline = i - 1
+                lastline = i
                 Exit For
             End If
         Next
 
         ' Empty lines are dropped, so the buttons that prefix a CRLF never add a blank depth.
-        Dim NormDepth() As String = txtDepth.Text.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim NormDepth() As String = txtDepth.Text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim iNormDepth(NormDepth.Length - 1) As Double
         For i = 0 To iNormDepth.Length - 1
             iNormDepth(i) = NormDepth(i)
