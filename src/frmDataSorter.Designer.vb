@@ -192,6 +192,7 @@ Partial Class frmDataSorter
         Me.NumInterval.DecimalPlaces = 1
         Me.NumInterval.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.NumInterval.Location = New System.Drawing.Point(74, 156)
+        Me.NumInterval.Minimum = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.NumInterval.Name = "NumInterval"
         Me.NumInterval.Size = New System.Drawing.Size(73, 20)
         Me.NumInterval.TabIndex = 8

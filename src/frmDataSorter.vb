@@ -48,6 +48,10 @@ Public Class frmDataSorter
         Dim NormDepth() As String = txtDepth.Text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim iNormDepth(NormDepth.Length - 1) As Double
         For i = 0 To iNormDepth.Length - 1
+            If Not IsNumeric(NormDepth(i)) Then
+                MsgBox("the depths must be numbers, one a line: '" & NormDepth(i) & "' is not")
+                Exit Sub
+            End If
             iNormDepth(i) = NormDepth(i)
         Next
 
@@ -110,9 +114,9 @@ Public Class frmDataSorter
                 'Get the intervall
                 For i = 3 To lastline - 1
                     cd = System.Convert.ToDouble(tmpVals(i, DepthCol))
-                    ' A strictly deeper sample counts as Down. An equal depth counts as Up with
-                    ' dUp = 0, so an exact match returns that row's value.
-                    If cd > .Depth Then
+                    ' A deeper or equal sample counts as Down, so an exact match, the deepest
+                    ' sample included, returns that row's value.
+                    If cd >= .Depth Then
                         d = cd - .Depth
                         If d < .dDown Then
                             .dDown = d
@@ -126,8 +130,8 @@ Public Class frmDataSorter
                         End If
                     End If
                 Next
-                ' If no deeper sample exists, no values are added. The output row then holds only
-                ' the depth.
+                ' If no sample lies at or below the depth, no values are added. The output row then
+                ' holds only the depth.
                 If Not .dDown = 100 Then
                     distance = System.Convert.ToDouble(tmpVals(.UpIndex, DepthCol)) - System.Convert.ToDouble(tmpVals(.DownIndex, DepthCol))
                     d = System.Convert.ToDouble(tmpVals(.UpIndex, DepthCol)) - .Depth
@@ -279,7 +283,9 @@ Public Class frmDataSorter
         ' Starting with a CRLF keeps the first new depth off the end of any existing last line.
         txtDepth.Text = txtDepth.Text + vbCrLf
         ' Example: min 0, max 135, interval 1 gives tmp1 = 135, so 136 depths from 0 to 135.
-        For i = 0 To tmp1
+        ' Int drops a part step, so no depth passes max; CDec first rounds off the binary error of
+        ' the division (33 / 1.1 gives 29.999999999999996).
+        For i = 0 To Int(CDec(tmp1))
             txtDepth.Text = txtDepth.Text + CStr(iMin + (i * iInterval)) + vbCrLf
         Next
     End Sub

@@ -25,6 +25,21 @@ Public Class FormJobsTests
         CType(Find(f, name), Button).PerformClick()
     End Sub
 
+    ' Clicks, and closes the message box that the click opens; False if none opened.
+    Private Shared Function ClickPastMessage(ByVal f As Form, ByVal name As String) As Boolean
+        Dim closed As Boolean = False
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each o As Form In Application.OpenForms
+                                        If o IsNot f Then o.Close() : closed = True : Exit For
+                                    Next
+                                End Sub
+        closer.Start()
+        Click(f, name)
+        closer.Dispose()
+        Return closed
+    End Function
+
     <Fact>
     Public Sub StartShowsTheWindowWithDefaultDepths()
         Using f = Open()
@@ -36,23 +51,28 @@ Public Class FormJobsTests
         End Using
     End Sub
 
-    ' Typed depths end with LF alone under Mono; blank rows follow the data; Time is not numeric.
+    ' Typed depths end with LF alone under Mono; blank rows follow the data; Time is not numeric;
+    ' 3.5 is the deepest sample; a depth that is not a number is refused.
     <Fact>
     Public Sub NormalizeInterpolatesNumericColumnsToTheDepths()
         Using f = Open()
-            Find(f, "txtDepth").Text = "0" & vbLf & "1" & vbLf & "2.5" & vbLf & "3" & vbLf & "5"
+            Find(f, "txtDepth").Text = "0" & vbLf & "1" & vbLf & "2.5" & vbLf & "3" & vbLf & "3.5" & vbLf & "5"
             Clipboard.SetText(Table("Depth|Temp|Cond|Time", "m|C|uS|hh:mm", "Dep|temp|LF|t",
                                     "0.5|20|100|10:00", "1.0|20|100|10:01", "2.0|18|110|10:02",
                                     "3.5|15|120|10:03", "|||", "|||"))
             Click(f, "cmdAnalyze")
             Assert.Equal("working...", Find(f, "lblStatus").Text)
             Assert.Equal(Table("Depth|Temp|Cond|", "|C|uS|", "|temp|LF|", "0|20|100|", "1|20|100|",
-                               "2.5|17|113.333333333333|", "3|16|116.666666666667|", "5|"), Clipboard.GetText)
+                               "2.5|17|113.333333333333|", "3|16|116.666666666667|", "3.5|15|120|", "5|"), Clipboard.GetText)
             Dim until As Date = Now.AddSeconds(5)
             While Find(f, "lblStatus").Text = "working..." AndAlso Now < until
                 Application.DoEvents()
             End While
             Assert.Equal("ready...", Find(f, "lblStatus").Text)
+            Clipboard.SetText("copied")
+            Find(f, "txtDepth").Text = "1" & vbLf & "2x"
+            Assert.True(ClickPastMessage(f, "cmdAnalyze"))
+            Assert.Equal("copied", Clipboard.GetText)
         End Using
     End Sub
 
@@ -83,6 +103,12 @@ Public Class FormJobsTests
             CType(Find(f, "NumInterval"), NumericUpDown).Value = 0.5D
             Click(f, "Button1")
             Assert.Equal(Table("", "2", "2.5", "3", "3.5", "4"), Find(f, "txtDepth").Text)
+            ' The interval does not step down to 0, where the step count would overflow.
+            Dim interval = CType(Find(f, "NumInterval"), NumericUpDown)
+            interval.Value = 0.1D
+            interval.DownButton()
+            Click(f, "Button1")
+            Assert.EndsWith(vbCrLf & "3.9" & vbCrLf & "4" & vbCrLf, Find(f, "txtDepth").Text)
         End Using
     End Sub
 
