@@ -100,11 +100,11 @@ Public Class FormJobsTests
             Find(f, "txtDepth").Text = ""
             CType(Find(f, "NumMin"), NumericUpDown).Value = 2
             CType(Find(f, "NumMax"), NumericUpDown).Value = 4
-            CType(Find(f, "NumInterval"), NumericUpDown).Value = 0.5D
+            Dim interval = CType(Find(f, "NumInterval"), NumericUpDown)
+            interval.Value = 0.5D
             Click(f, "Button1")
             Assert.Equal(Table("", "2", "2.5", "3", "3.5", "4"), Find(f, "txtDepth").Text)
             ' The interval does not step down to 0, where the step count would overflow.
-            Dim interval = CType(Find(f, "NumInterval"), NumericUpDown)
             interval.Value = 0.1D
             interval.DownButton()
             Click(f, "Button1")
