@@ -56,16 +56,16 @@ Public Class frmDataSorter
         Next
 
 
-        Dim iDepthCol As Integer = 0
+        Dim DepthColCount As Integer = 0
         Dim DepthCol As Integer
         For j = 0 To lastCol - 1
             ' The match is exact and case-sensitive. Only one column may be named "Depth".
             If tmpVals(0, j) = "Depth" Then
-                iDepthCol = iDepthCol + 1
+                DepthColCount = DepthColCount + 1
                 DepthCol = j
             End If
         Next
-        If Not iDepthCol = 1 Then
+        If Not DepthColCount = 1 Then
             MsgBox("the inputdata must contain once and only once the term 'Depth' in the first line")
             Exit Sub
         End If
@@ -73,19 +73,19 @@ Public Class frmDataSorter
         lblStatus.Text = "working..."
 
         Dim liValues As New List(Of clsDataItem)
-        Dim in1 As Integer
+        Dim nonNumeric As Integer
 
         For j = 0 To lastCol - 1
             ' A column is interpolated only if every data cell is numeric. Unnamed columns and the
             ' Depth column are skipped.
             If tmpVals(0, j) <> "" And tmpVals(0, j) <> "Depth" Then
-                in1 = 0
+                nonNumeric = 0
                 For i = 3 To lastline - 1
                     If Not IsNumeric(tmpVals(i, j)) Then
-                        in1 = in1 + 1
+                        nonNumeric = nonNumeric + 1
                     End If
                 Next
-                If in1 = 0 Then
+                If nonNumeric = 0 Then
                     liValues.Add(New clsDataItem(j, tmpVals(0, j), tmpVals(1, j), tmpVals(2, j)))
                 End If
             End If
@@ -100,7 +100,7 @@ Public Class frmDataSorter
         Dim cNormDepth As clsNormDepth
         Dim d, distance As Double
 
-        Dim nvi As Double
+        Dim newValue As Double
 
         For Each cNormDepth In liNormDepths
 
@@ -139,14 +139,14 @@ Public Class frmDataSorter
                         ' If no shallower sample exists, the nearest deeper value is copied
                         ' unchanged.
                         If .dUp = 100 Then
-                            nvi = System.Convert.ToDouble(tmpVals(cNormDepth.DownIndex, itm.Index))
-                            .Values.Add(New clsDataItem(itm.Index, itm.Descriptor, nvi))
+                            newValue = System.Convert.ToDouble(tmpVals(cNormDepth.DownIndex, itm.Index))
+                            .Values.Add(New clsDataItem(itm.Index, itm.Descriptor, newValue))
                         Else
                             ' Example: Up at depth 1.0 reads 20, Down at 2.0 reads 18, target is
                             ' 1.4. Then distance = -1, d = -0.4, and (18-20)/(-1)*(-0.4)+20 =
                             ' 19.2.
-                            nvi = ((System.Convert.ToDouble(tmpVals(cNormDepth.DownIndex, itm.Index)) - System.Convert.ToDouble(tmpVals(cNormDepth.UpIndex, itm.Index))) / distance * d) + System.Convert.ToDouble(tmpVals(cNormDepth.UpIndex, itm.Index))
-                            .Values.Add(New clsDataItem(itm.Index, itm.Descriptor, nvi))
+                            newValue = ((System.Convert.ToDouble(tmpVals(cNormDepth.DownIndex, itm.Index)) - System.Convert.ToDouble(tmpVals(cNormDepth.UpIndex, itm.Index))) / distance * d) + System.Convert.ToDouble(tmpVals(cNormDepth.UpIndex, itm.Index))
+                            .Values.Add(New clsDataItem(itm.Index, itm.Descriptor, newValue))
                         End If
                     Next
                 Else
