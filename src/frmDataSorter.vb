@@ -272,20 +272,16 @@ Public Class frmDataSorter
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i As Integer
         Dim iMin, iMax, iInterval As Double
-        iMin = System.Convert.ToDouble(NumMin.Value)
-        iMax = System.Convert.ToDouble(NumMax.Value)
-        iInterval = System.Convert.ToDouble(NumInterval.Value)
-
-        Dim tmp1 As Double
-
-        tmp1 = (iMax - iMin) / iInterval
+        iMin = NumMin.Value
+        iMax = NumMax.Value
+        iInterval = NumInterval.Value
 
         ' Starting with a CRLF keeps the first new depth off the end of any existing last line.
         txtDepth.Text = txtDepth.Text + vbCrLf
-        ' Example: min 0, max 135, interval 1 gives tmp1 = 135, so 136 depths from 0 to 135.
+        ' Example: min 0, max 135, interval 1 gives 135 steps, so 136 depths from 0 to 135.
         ' Int drops a part step, so no depth passes max; CDec first rounds off the binary error of
         ' the division (33 / 1.1 gives 29.999999999999996).
-        For i = 0 To Int(CDec(tmp1))
+        For i = 0 To Int(CDec((iMax - iMin) / iInterval))
             txtDepth.Text = txtDepth.Text + CStr(iMin + (i * iInterval)) + vbCrLf
         Next
     End Sub
